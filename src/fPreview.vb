@@ -332,7 +332,7 @@ Public Class fPreview
         hints.Text = IIf(hints.Checked = True, "Turn on mouse tips.", "Turn off mouse tips.")
     End Sub
 
-    Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.Windows.Forms.LinkLabelLinkClickedEventArgs)
+    Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripLabel1.Click
         Process.Start("http://www.ralnonix.example")
     End Sub
 
