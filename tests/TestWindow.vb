@@ -110,7 +110,7 @@ Module TestWindow
 
     ''' <summary>The questions of a worksheet: the equation, then the choices A to D if there are any.</summary>
     Public Function questionsOf(ByVal text As String) As List(Of String())
-        Return Regex.Matches(text, "(?m)^\d+\. (.+)\n(?:    A\. (.+)\n    B\. (.+)\n    C\. (.+)\n    D\. (.+)\n)?").Cast(Of Match) _
+        Return Regex.Matches(text, "(?m)^\f?\d+\. (.+)\n(?:    A\. (.+)\n    B\. (.+)\n    C\. (.+)\n    D\. (.+)\n)?").Cast(Of Match) _
             .Select(Function(m) m.Groups.Cast(Of Group).Skip(1).Where(Function(g) g.Success).Select(Function(g) g.Value).ToArray()).ToList()
     End Function
 
