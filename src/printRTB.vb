@@ -12,8 +12,9 @@ Namespace Global.library
         Private nextLine As Integer
 
         Public Sub PrintRichTextContents(ByVal pd As PrintDocument)
-            'each form feed begins a line of its own, so a page break is always at a line's start
-            printLines = Text.Replace(vbCr, "").Replace(ControlChars.FormFeed, vbLf & ControlChars.FormFeed).Split(vbLf)
+            'each form feed begins a line of its own, so a page break is always at a line's start;
+            'the line breaks that end the text are dropped, so they start no page of their own
+            printLines = Text.Replace(vbCr, "").TrimEnd(ControlChars.Lf).Replace(ControlChars.FormFeed, vbLf & ControlChars.FormFeed).Split(vbLf)
             nextLine = 0
             AddHandler pd.PrintPage, AddressOf printPage
             pd.Print()

@@ -8,7 +8,7 @@ Public Class PrintTests
     <Fact>
     Public Sub printGivesPagesOfQuestionsThenTheKey()
         Dim pdfFolder = Path.Combine(Environment.GetFolderPath(Environment.SpecialFolder.Personal), "PDF")
-        Dim before = If(Directory.Exists(pdfFolder), Directory.GetFiles(pdfFolder), {})
+        Dim before = Directory.CreateDirectory(pdfFolder).GetFiles().Select(Function(file) file.FullName)
         clickLater(ui(Function() main.createHeader))
         Dim header = waitForWindow("Header")
         ui(Sub()
@@ -36,7 +36,7 @@ Public Class PrintTests
             Assert.Equal(Enumerable.Range(1, 7), numbers(pages(0)))
             Assert.Equal({8, 9}.Concat(Enumerable.Range(1, 9)), numbers(pages(1)))
             Assert.Equal(9, Regex.Matches(pages(1), "(?m)^\d+\. [ABCD]$").Count)
-            Assert.All(pages.Skip(2), Sub(page) Assert.Equal("", page.Trim()))
+            Assert.Equal(2, pages.Length - 1) 'pdftotext ends each page with a form feed
             Assert.Equal(worksheet, ui(Function() main.questionPreview.Text))
         Finally
             ui(Sub() header.Controls("headerText").Text = "")
@@ -44,16 +44,21 @@ Public Class PrintTests
     End Sub
 
     <Fact>
-    Public Sub printRTBBreaksAPageThatIsFull()
-        Dim preview As New PreviewPrintController
-        ui(Sub()
-               Dim box As New library.printRTB
-               box.Font = New Font("Courier New", 12)
-               box.Text = String.Join(vbLf, Enumerable.Range(1, 150))
-               Dim document As New PrintDocument
-               document.PrintController = preview
-               box.PrintRichTextContents(document)
-           End Sub)
-        Assert.InRange(preview.GetPreviewPageInfo().Length, 3, 5)
+    Public Sub printRTBBreaksAPageThatIsFullButNotForTheLineBreaksAtTheEnd()
+        Dim pageCount = Function(text As String)
+                            Dim preview As New PreviewPrintController
+                            ui(Sub()
+                                   Dim box As New library.printRTB
+                                   box.Font = New Font("Courier New", 12)
+                                   box.Text = text
+                                   Dim document As New PrintDocument
+                                   document.PrintController = preview
+                                   box.PrintRichTextContents(document)
+                               End Sub)
+                            Return preview.GetPreviewPageInfo().Length
+                        End Function
+        Dim lines = String.Join(vbLf, Enumerable.Range(1, 150))
+        Assert.InRange(pageCount(lines), 3, 5)
+        Assert.Equal(pageCount(lines), pageCount(lines & New String(ControlChars.Lf, 200)))
     End Sub
 End Class
