@@ -254,6 +254,7 @@ Public Class fPreview
             rtp.Font = questionPreview.Font
             rtp.Rtf = questionPreview.Rtf
             rtp.PrintRichTextContents(Pd)
+            rtp.Dispose() : Pd.Dispose()
         End If
         ' The worksheet is rebuilt because the append above changed questionPreview.
         questionPreview.Clear() : answerPreview.Clear() : printFile.Enabled = True : generateForms.Enabled = False
@@ -266,8 +267,9 @@ Public Class fPreview
 
     Private Sub pageNum_ValueChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles pageNum.ValueChanged
         questionPreview.Clear() : answerPreview.Clear()
-        ' The preview is rebuilt only when the worksheet has more than one question.
-        If totalQuestions > 1 Then
+        ' The preview is rebuilt only when there are questions: Generate empties questList before
+        ' it sets the page back to 1, and questionType then builds form 1 itself.
+        If questList.Count > 0 Then
             pmCreateForm.createWorksheet(CInt(pageNum.Value) - 1) : createView()
         End If
         If questRepeat.Count > 0 Then

@@ -450,8 +450,8 @@ Module pmGetAnswer
                     Loop Until Math.Abs(denominator) > 1
                 Loop Until Not numerator Mod denominator = 0
 
-                ' The rounded value is used only in the substitution test. rightAnswer keeps the
-                ' reduced text.
+                ' The rounded value is used only in the substitution test, which allows for the
+                ' rounding. rightAnswer keeps the reduced text.
                 rightAnswerFinder = Math.Round(numerator / denominator, 10)
 
                 'reduces the numerator and denominotor if possible
@@ -461,7 +461,7 @@ Module pmGetAnswer
             'now we make sure that the answer type is implicit in creating a string. it has to be consistent
             'rightAnswerFinder is necessary to ensure that the program actually calculates it.
         Loop Until IIf(Not answerType = "none",
-                       (var_Coeff1 * rightAnswerFinder + var_Constant1 = var_Coeff3 * rightAnswerFinder + var_Constant3),
+                       Math.Abs(var_Coeff1 * rightAnswerFinder + var_Constant1 - (var_Coeff3 * rightAnswerFinder + var_Constant3)) < 0.000001,
                        var_Coeff1 = var_Coeff3 And Not Math.Round(var_Constant1 / var_Coeff1, 10) = Math.Round(var_Constant3 / var_Coeff3, 10))
 
         'x = 0 builds the left side, x = 1 builds the right side

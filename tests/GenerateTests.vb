@@ -50,6 +50,11 @@ Public Class GenerateTests
         Assert.All(equations, Sub(e) Assert.Equal(equations(0), e))
         Assert.Equal(3, forms.Take(3).Distinct().Count())
         Assert.Equal(forms(0), forms(3))
+
+        ' A worksheet of one question is built again for another form too.
+        generate(1, 0, 0, 0, forms:=2)
+        ui(Sub() main.pageNum.Value = 2)
+        Assert.Single(keyedAnswers(ui(Function() main.questionPreview.Text), ui(Function() main.answerPreview.Text)))
     End Sub
 
     <Fact>

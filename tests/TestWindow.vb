@@ -26,7 +26,7 @@ Module TestWindow
                 loopThread = New Thread(Sub()
                                             Do
                                                 ' A new start of the program has made no questions yet.
-                                                totalQuestions = 0 : questRepeat.Clear()
+                                                questList.Clear() : questRepeat.Clear()
                                                 Dim shown = Global.equationChallenge.My.MyProject.Forms.fPreview
                                                 AddHandler shown.Shown, Sub() window = shown
                                                 AddHandler shown.FormClosed, Sub() window = Nothing

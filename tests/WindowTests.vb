@@ -59,6 +59,10 @@ Public Class WindowTests
         Assert.StartsWith("Algebra Quiz" & vbLf & "Name:" & vbLf & vbLf & "1. ", ui(Function() main.questionPreview.Text))
         ui(Sub() main.pageNum.Value = 2)
         Assert.StartsWith("Algebra Quiz" & vbLf & "Name:" & vbLf & vbLf & "1. ", ui(Function() main.questionPreview.Text))
+        ' Generate from form 2 writes the header of form 1 once.
+        generate(3, 0, 0, 0, forms:=2)
+        Assert.StartsWith("Algebra Quiz" & vbLf & "Name:" & vbLf & vbLf & "1. ", ui(Function() main.questionPreview.Text))
+        ui(Sub() main.pageNum.Value = 2)
 
         ' Its close box only hides it, so what is written stays.
         ui(Sub()
