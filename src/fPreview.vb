@@ -277,7 +277,7 @@ Public Class fPreview
         End If
     End Sub
 
-    Private Sub numForms_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles numForms.TextChanged
+    Private Sub numForms_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles numForms.TextChanged
         If Val(numForms.Text) > 1 And multChoice.Checked = True Then
             toggleQuestions.Enabled = True : toggleQuestions.Checked = True : toggleAnswers.Enabled = True : toggleAnswers.Checked = True
         Else
@@ -334,7 +334,7 @@ Public Class fPreview
         hints.Text = IIf(hints.Checked = True, "Turn on mouse tips.", "Turn off mouse tips.")
     End Sub
 
-    Private Sub LinkLabel1_LinkClicked(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripLabel1.Click
+    Private Sub ToolStripLabel1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ToolStripLabel1.Click
         Process.Start("http://www.ralnonix.example")
     End Sub
 
