@@ -217,8 +217,8 @@ Module pmGetAnswer
         Dim equationLeft As String                     'the string for equation left
         Dim equationRight As String                    'the string for equation right
         Dim length As Integer                          'how long is equation
-        Dim coeffLen As Integer                        'the length of the coefficent
-        Dim constantLen As Integer                     'the length of the constant
+        Dim halfLength As Integer                      'half the length of the equation, rounded up
+        Dim lengthLeft As Integer                      'number of terms on the left side
         Dim var_Coeff1 As Integer                      'sum of the coefficents on the left side
         Dim var_Constant1 As Integer                   'sum of the constants on the left side
         Dim var_Coeff2 As Integer                      'factor in front of a bracket on the left side
@@ -238,7 +238,7 @@ Module pmGetAnswer
         Dim constantType2 As Integer                   'number of constants on the left side
         Dim varSign2 As String                         'either positive or negative
         Dim varSign3 As String
-        Dim constantLenRight As Integer
+        Dim lengthRight As Integer                     'number of terms on the right side
         Dim constantType4 As Integer                   'number of constants on the right side
         Dim coefficentType4 As Integer                 'number of coefficents on the right side
         Dim termListRight As ArrayList                 'holds the textual terms of the right side
@@ -250,9 +250,6 @@ Module pmGetAnswer
         Dim dubb2 As Integer
         Dim list As ArrayList
         Dim rightAnswerFinder As Decimal
-        Dim frmPrev As fPreview
-
-        frmPrev = fPreview
 
         termListLeft = New ArrayList
         termListRight = New ArrayList
@@ -260,21 +257,20 @@ Module pmGetAnswer
 
         'begins the creation of the question
         Do
-            ' length is 8 to 11, and coeffLen is half of it rounded up. For example, 9 gives 5.
+            ' length is 8 to 11, and halfLength is half of it rounded up. For example, 9 gives 5.
             length = randum.Next(8, 12)                'determines how long is equation, changed to extensive problem, more than three constants, can answer
-            coeffLen = IIf(length Mod 2 = 0, length / 2, (length + 1) / 2)      'the total length of the resulting coefficents
-            ' When length is 8, coeffLen is 4 and Next(5, 5) returns 5. So the left side always
+            halfLength = IIf(length Mod 2 = 0, length / 2, (length + 1) / 2)
+            ' When length is 8, halfLength is 4 and Next(5, 5) returns 5. So the left side always
             ' gets 5 or 6 slots.
-            constantLen = randum.Next(5, coeffLen + 1)                          'determines lenght for the constants for left side
+            lengthLeft = randum.Next(5, halfLength + 1)                        'determines how many terms the left side has
             ' The upper bound is exclusive, which leaves at least one constant slot on the left.
-            coefficentType2 = randum.Next(2, constantLen)                       'determine length of coefficent and constants for left side
-            constantType2 = constantLen - coefficentType2
-            constantLenRight = length - constantLen                             'how long are the constant and coefficent for right side
-            ' On the right, constantType4 counts the variable terms and coefficentType4 the
-            ' constants, as the loops below use them. For example, length 9 with constantLen 5
-            ' leaves 4 right slots, split 2/2 or 3/1.
-            constantType4 = randum.Next(2, constantLenRight)
-            coefficentType4 = constantLenRight - constantType4
+            coefficentType2 = randum.Next(2, lengthLeft)                     'determine length of coefficent and constants for left side
+            constantType2 = lengthLeft - coefficentType2
+            lengthRight = length - lengthLeft                                  'how long are the constant and coefficent for right side
+            ' The right side is split the same way. For example, length 9 with lengthLeft 5 leaves 4
+            ' right slots, split 2/2 or 3/1.
+            coefficentType4 = randum.Next(2, lengthRight)
+            constantType4 = lengthRight - coefficentType4
 
             'initializes the lists to have length zero to make creation easy
             Do
@@ -297,7 +293,7 @@ Module pmGetAnswer
                 'this loop will generate constants and coefficent for the left side of the equation
                 Do
                     'need to check for those constants price enough to be trinomials
-                    If constantLen >= 2 And coefficentType2 >= 1 And constantType2 >= 1 Then
+                    If lengthLeft >= 2 And coefficentType2 >= 1 And constantType2 >= 1 Then
                         'the purpose of repeater is to determine if the next variable should be a coefficent.
                         'repeater = 0 , next is var_coefficent. repeater = 1, next is constant.
                         'repeater >=2 forces the loop to stop.
@@ -338,7 +334,7 @@ Module pmGetAnswer
                 'this loop will create doubles for the right side of the equation
                 Do
                     'need to check for those constants and coefficents price enough to be trinomials
-                    If constantLenRight >= 2 And constantType4 >= 1 And coefficentType4 >= 1 Then
+                    If lengthRight >= 2 And coefficentType4 >= 1 And constantType4 >= 1 Then
                         ' The right side follows the same rules as the left.
                         repeater2 = randum.Next(0, 2)
 
@@ -358,14 +354,14 @@ Module pmGetAnswer
                             termListRight.Add(String.Format("{0}({1}{2} {3}) ",
                                                             var_Coeff4, varSign3, variable(counter),
                                                             var_Constant4))
-                            constantType4 = constantType4 - 1
                             coefficentType4 = coefficentType4 - 1
+                            constantType4 = constantType4 - 1
                             var_Coeff3 = var_Coeff3 + (var_Coeff4 * coefficent4)
                             var_Constant3 = var_Constant3 + (var_Coeff4 * var_Constant4)
                             dubb2 = dubb2 + 1
                         End If
                     End If
-                Loop Until constantType4 = 0 Or coefficentType4 = 0
+                Loop Until coefficentType4 = 0 Or constantType4 = 0
 
                 'this for loop generates each normal coefficents for left and right
                 For variableNeeded = 0 To coefficentType2 - 1
@@ -386,7 +382,7 @@ Module pmGetAnswer
                 Next
 
                 'generate right side the same way
-                For variableNeeded = 0 To constantType4 - 1
+                For variableNeeded = 0 To coefficentType4 - 1
                     ReDim Preserve coeffIndexRight(variableNeeded)
                     coeffIndexRight(variableNeeded) = getRandom(3, questionType)
                     termListRight.Add(IIf(coeffIndexRight(variableNeeded) = 1,
@@ -395,7 +391,7 @@ Module pmGetAnswer
                     var_Coeff3 = var_Coeff3 + coeffIndexRight(variableNeeded)
                 Next
 
-                For variableNeeded = 0 To coefficentType4 - 1
+                For variableNeeded = 0 To constantType4 - 1
                     ReDim Preserve constantIndexRight(variableNeeded)
                     constantIndexRight(variableNeeded) = getRandom(2, questionType)
                     termListRight.Add(constantIndexRight(variableNeeded) & " ")
@@ -417,8 +413,8 @@ Module pmGetAnswer
                 ' sums in the same ratio. IIf evaluates every argument, and / is floating point,
                 ' so a zero sum gives Infinity or NaN rather than an exception.
                 If repeater2 = 0 Then
-                    constantType4 = constantType4 + dubb2
                     coefficentType4 = coefficentType4 + dubb2
+                    constantType4 = constantType4 + dubb2
                 End If
 
                 'we need to make sure that the coefficents and constants fit the type of answer
