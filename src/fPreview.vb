@@ -21,12 +21,12 @@ Public Class fPreview
             pageNum.Maximum = Val(numForms.SelectedItem)
             questRepeat.Clear()
             questList.Clear()
-            cbQuestype.Clear()
-            cbQuestnum.Clear()
+            questChoices.Clear()
+            questRightPos.Clear()
             clear.Enabled = True
             questionPreview.Clear()
             answerPreview.Clear()
-            tempQuestList.Clear()
+            formOrders.Clear()
             ProgressBar1.Show()
             pageNum.Value = 1
             questionType()

@@ -14,17 +14,17 @@ Module pmCreateForm
         If fHeader.headerText.Text <> "" Then questions = String.Join(vbLf, fHeader.headerText.Lines) & vbLf & vbLf
         For position = 0 To questList.Count - 1
             'order(0) is the question shown here, order(1) to order(4) its choices shown as A to D
-            order = tempQuestList(form)(position)
-            choices = cbQuestype(order(0))
+            order = formOrders(form)(position)
+            choices = questChoices(order(0))
             If position > 0 And position Mod fPreview.maxProblems.Value = 0 Then questions = questions & ControlChars.FormFeed
             questions = questions & (position + 1) & ". " & questList(order(0)) & vbLf
             If fPreview.multChoice.Checked = True Then
                 For letter = 0 To 3
                     questions = questions & "    " & getLetter(letter) & ". " & choices(order(letter + 1)) & vbLf
-                    If order(letter + 1) = cbQuestnum(order(0)) Then answers = answers & (position + 1) & ". " & getLetter(letter) & vbLf
+                    If order(letter + 1) = questRightPos(order(0)) Then answers = answers & (position + 1) & ". " & getLetter(letter) & vbLf
                 Next
             Else
-                answers = answers & (position + 1) & ". " & choices(cbQuestnum(order(0))) & vbLf
+                answers = answers & (position + 1) & ". " & choices(questRightPos(order(0))) & vbLf
             End If
             questions = questions & IIf(fPreview.separator.Checked = True, New String("-"c, 40), "") & vbLf
         Next

@@ -1,12 +1,12 @@
 Module pmQuestionType
     ''' <summary>
     ''' The lists of one run, emptied by Generate and filled by questionType. Question i of the run
-    ''' (in the order made) has its equation in questList(i), its four choices in cbQuestype(i) and
-    ''' the position of the right choice in cbQuestnum(i). tempQuestList(form) holds the order of
+    ''' (in the order made) has its equation in questList(i), its four choices in questChoices(i) and
+    ''' the position of the right choice in questRightPos(i). formOrders(form) holds the order of
     ''' that form: one entry per question, {question, choice shown as A, B, C, D}. questRepeat holds
     ''' every equation that was already made earlier in the run.
     ''' </summary>
-    Public questRepeat, questList, cbQuestype, cbQuestnum, tempQuestList As New ArrayList
+    Public questRepeat, questList, questChoices, questRightPos, formOrders As New ArrayList
     Public randum As New Random
     Public totalQuestions As Integer
     ''' <summary>1 when 'No solution' and 'Many solutions' are offered as choices C and D.</summary>
@@ -62,8 +62,8 @@ Module pmQuestionType
 
                 If questList.Contains(equation) Then questRepeat.Add(equation)
                 questList.Add(equation)
-                cbQuestype.Add(choices)
-                cbQuestnum.Add(rightPos)
+                questChoices.Add(choices)
+                questRightPos.Add(rightPos)
                 counter = counter + 1
                 fPreview.ProgressBar1.Value = Math.Min(counter, totalQuestions)
             Next
@@ -77,7 +77,7 @@ Module pmQuestionType
                 If form > 0 And fPreview.toggleAnswers.Checked = True Then shuffle(order(q), 1)
             Next
             If form > 0 And fPreview.toggleQuestions.Checked = True Then shuffle(order, 0)
-            tempQuestList.Add(order)
+            formOrders.Add(order)
         Next
 
         pmCreateForm.createWorksheet(0)
