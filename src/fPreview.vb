@@ -35,7 +35,7 @@ Public Class fPreview
                 colorText()
                 ' Picks singular or plural wording.
                 Dim sCount = IIf(questRepeat.Count = 1, " question.", " questions.")
-                warnings.Text = ("You have " & String.Format("{0}", questRepeat.Count) & " repeated" + sCount) + ControlChars.Lf
+                warnings.Text = ("You have " & questRepeat.Count & " repeated" + sCount) + ControlChars.Lf
             End If
             ProgressBar1.Value = 0
             ProgressBar1.Hide()
@@ -134,33 +134,33 @@ Public Class fPreview
         If wholeNumbers.Checked = False And fractions.Checked = False Then
             unique.Checked = False
         End If
-        wholeNumbersCount.Enabled = IIf(wholeNumbers.Checked = True, True, False)
+        wholeNumbersCount.Enabled = wholeNumbers.Checked
     End Sub
 
     Private Sub fractions_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles fractions.CheckedChanged
         If wholeNumbers.Checked = False And fractions.Checked = False Then
             unique.Checked = False
         End If
-        fractions.Enabled = IIf(unique.Checked = True, True, False)
-        fractionCount.Enabled = IIf(fractions.Checked = True, True, False)
+        fractions.Enabled = unique.Checked
+        fractionCount.Enabled = fractions.Checked
         If fractions.Checked = False Then
             fractionCount.Value = 0
         End If
     End Sub
 
     Private Sub unique_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles unique.CheckedChanged
-        uniqueCount.Enabled = IIf(unique.Checked = True, True, False) : uniqueCount.Value = IIf(unique.Checked = True, 1, 0)
+        uniqueCount.Enabled = unique.Checked : uniqueCount.Value = IIf(unique.Checked = True, 1, 0)
         If unique.Checked = False Then
             uniqueCount.Value = 0
         End If
-        wholeNumbers.Enabled = IIf(unique.Checked = True, True, False)
+        wholeNumbers.Enabled = unique.Checked
         If unique.Checked = False Then
             wholeNumbers.Checked = False : fractions.Checked = False
         End If
         ' Checking Unique also checks Integer Answers, so all unique questions start as integer
         ' answers.
         If unique.Checked = True Then wholeNumbers.Checked = True
-        fractions.Enabled = IIf(unique.Checked = True, True, False)
+        fractions.Enabled = unique.Checked
         If fractions.Checked = False Then
             fractionCount.Value = 0
         End If
@@ -175,11 +175,11 @@ Public Class fPreview
     End Sub
 
     Private Sub noSolution_CheckedChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles noSolution.CheckedChanged
-        noSolutionCount.Enabled = IIf(noSolution.Checked = True, True, False) : noSolutionCount.Value = IIf(noSolution.Checked = True, 1, 0)
+        noSolutionCount.Enabled = noSolution.Checked : noSolutionCount.Value = IIf(noSolution.Checked = True, 1, 0)
     End Sub
 
     Private Sub infinity_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles infinity.CheckedChanged
-        infinityCount.Enabled = IIf(infinity.Checked = True, True, False) : infinityCount.Value = IIf(infinity.Checked = True, 1, 0)
+        infinityCount.Enabled = infinity.Checked : infinityCount.Value = IIf(infinity.Checked = True, 1, 0)
     End Sub
 
     ''' <summary>
@@ -302,7 +302,7 @@ Public Class fPreview
     End Sub
 
     Private Sub fPreview_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
-        ' A checked box means tips are off, so the text offers the opposite action.
+        ' A checked cBox2 means tips are off, so the text offers the opposite action.
         hints.Text = IIf(hints.Checked = True, "Turn on mouse tips.", "Turn off mouse tips.")
         maxProblems.Maximum = IIf(multChoice.Checked = True, 7, 20) : maxProblems.Value = IIf(multChoice.Checked = True, 7, 20)
         Dim cBox2 As CheckBox
@@ -330,7 +330,7 @@ Public Class fPreview
     End Sub
 
     Private Sub hints_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles hints.CheckedChanged
-        ToolTip1.Active = IIf(hints.Checked = False, True, False)
+        ToolTip1.Active = Not hints.Checked
         hints.Text = IIf(hints.Checked = True, "Turn on mouse tips.", "Turn off mouse tips.")
     End Sub
 
@@ -407,6 +407,6 @@ Public Class fPreview
 
     Private Sub total_TextChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles total.TextChanged
         ' Generate stays disabled while the total is zero.
-        generateForms.Enabled = IIf(Val(total.Text) > 0, True, False)
+        generateForms.Enabled = Val(total.Text) > 0
     End Sub
 End Class
