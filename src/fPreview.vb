@@ -302,29 +302,29 @@ Public Class fPreview
     End Sub
 
     Private Sub fPreview_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
-        ' A checked cBox2 means tips are off, so the text offers the opposite action.
+        ' A checked box means tips are off, so the text offers the opposite action.
         hints.Text = IIf(hints.Checked = True, "Turn on mouse tips.", "Turn off mouse tips.")
         maxProblems.Maximum = IIf(multChoice.Checked = True, 7, 20) : maxProblems.Value = IIf(multChoice.Checked = True, 7, 20)
-        Dim cBox2 As CheckBox
+        Dim box As CheckBox
         ' Only check boxes one level inside a Panel get the hover and press images. Check boxes
         ' placed directly on the form do not.
-        For Each c2 In Controls
-            If TypeOf c2 Is Panel Then
-                For Each c1 In c2.Controls
-                    If TypeOf c1 Is CheckBox Then
-                        cBox2 = DirectCast(c1, CheckBox) : AddHandler cBox2.CheckedChanged, AddressOf CheckBox_CheckChanged : AddHandler cBox2.MouseEnter, AddressOf CheckBox_MouseEnter : AddHandler cBox2.MouseLeave, AddressOf CheckBox_MouseLeave : AddHandler cBox2.MouseUp, AddressOf CheckBox_MouseUp : AddHandler cBox2.MouseDown, AddressOf CheckBox_MouseDown
+        For Each item In Controls
+            If TypeOf item Is Panel Then
+                For Each child In item.Controls
+                    If TypeOf child Is CheckBox Then
+                        box = DirectCast(child, CheckBox) : AddHandler box.CheckedChanged, AddressOf CheckBox_CheckChanged : AddHandler box.MouseEnter, AddressOf CheckBox_MouseEnter : AddHandler box.MouseLeave, AddressOf CheckBox_MouseLeave : AddHandler box.MouseUp, AddressOf CheckBox_MouseUp : AddHandler box.MouseDown, AddressOf CheckBox_MouseDown
                         ' Sets the starting image to match the loaded check state, including
                         ' states restored from settings.
-                        c1.BackgroundImage = IIf(cBox2.Checked = True, My.Resources.grayButtonPress, Nothing)
+                        child.BackgroundImage = IIf(box.Checked = True, My.Resources.grayButtonPress, Nothing)
                     End If
                 Next
             End If
         Next
-        Dim m1 As NumericUpDown
+        Dim upDown As NumericUpDown
         ' Only NumericUpDown controls placed directly on the form get the empty-text handler.
-        For Each c2 In Controls
-            If TypeOf c2 Is NumericUpDown Then
-                m1 = DirectCast(c2, NumericUpDown) : AddHandler m1.Validating, AddressOf NumericUpDown_Validating
+        For Each item In Controls
+            If TypeOf item Is NumericUpDown Then
+                upDown = DirectCast(item, NumericUpDown) : AddHandler upDown.Validating, AddressOf NumericUpDown_Validating
             End If
         Next
     End Sub
